@@ -9,27 +9,15 @@ Public Class error_insufficientpermissions4
     Inherits System.Web.UI.Page
     Implements System.Web.SessionState.IRequiresSessionState
 
-    Protected WithEvents litHead As Global.System.Web.UI.WebControls.Literal
-
     Protected WithEvents RadCodeBlock1 As Global.Telerik.Web.UI.RadCodeBlock
 
-    Protected WithEvents Head1 As Global.System.Web.UI.HtmlControls.HtmlHead
-
     Protected WithEvents RadScriptManager1 As Global.Telerik.Web.UI.RadScriptManager
-
-    Protected WithEvents Image2 As Global.System.Web.UI.WebControls.Image
 
     Protected WithEvents RadCodeBlock2 As Global.Telerik.Web.UI.RadCodeBlock
 
     Protected WithEvents MainNavActions As Global.Telerik.Web.UI.RadComboBox
 
-    Protected WithEvents RequestListAccessDiv1 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    Protected WithEvents RequestListAccessDiv2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
     Protected WithEvents MainPanel As Global.Telerik.Web.UI.RadAjaxPanel
-
-    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
     Protected ReadOnly Property Profile() As Global.System.Web.Profile.DefaultProfile
         Get
@@ -77,7 +65,6 @@ Public Class error_insufficientpermissions4
                 ' actions a passive node disables.
                 MainNavActions.Items(2).Enabled = False
                 MainNavActions.Items(3).Enabled = False
-                MainNavActions.Items(4).Enabled = False
             End If
 
         End If

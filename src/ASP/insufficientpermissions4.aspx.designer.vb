@@ -2,8 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Namespace ASP
-Partial Public Class error_insufficientpermissions4_aspx
+Partial Public Class error_insufficientpermissions4
 
     '''<summary>
     '''Head1 control.
@@ -59,4 +58,3 @@ Partial Public Class error_insufficientpermissions4_aspx
     '''</remarks>
     Protected WithEvents RequestListAccessDiv2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 End Class
-End Namespace
