@@ -1,0 +1,7 @@
+Namespace ASP
+
+<System.Runtime.CompilerServices.CompilerGlobalScope()>
+Public Class global_asax
+    Inherits Global.System.Web.HttpApplication
+End Class
+End Namespace
