@@ -82,7 +82,7 @@ Public Class error_insufficientpermissions4
             Dim script As String = "openRequestScreen();"
             ' Both branches register under the same key, so at most one openRequestScreen call is
             ' emitted per postback.
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", script.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", script, True)
 
         End If
 
@@ -91,7 +91,7 @@ Public Class error_insufficientpermissions4
             Session("RA_Permissions") = "M"
 
             Dim script As String = "openRequestScreen();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", script.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", script, True)
 
         End If
 
