@@ -60,7 +60,7 @@ Public Class PageTests
     End Function
 
     <Fact>
-    Public Sub J1_ShowsTitleListAndRequestSection()
+    Public Sub ShowsTitleListAndRequestSection()
         Dim id As Integer = AddPassword("root <db1>", "Servers & DBs", Feature)
         Dim page As String = OpenSession(id, False).GetStringAsync(PagePath).Result
 
@@ -96,7 +96,7 @@ Public Class PageTests
     <Theory>
     <InlineData("ViewAccess", "V")>
     <InlineData("ModifyAccess", "M")>
-    Public Sub J2_RequestOpensRequestScreenWithPermissions(ByVal value As String, ByVal permissions As String)
+    Public Sub RequestOpensRequestScreenWithPermissions(ByVal value As String, ByVal permissions As String)
         Dim id As Integer = AddPassword("root <db2>", "Databases", Feature)
         Dim client As HttpClient = OpenSession(id, False)
 
